@@ -1,0 +1,28 @@
+Imports System.Windows.Forms
+Public Class MyMenuTreeView
+    Inherits ValrolioControls.ocTreeView
+
+    Public Event ContextChanged(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+
+    Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+        MyBase.OnMouseDown(e)
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+
+                ' Clicking off any node gives Nothing, which clears the selection and raises
+                ' ContextChanged with no node.
+                Dim tempnode As TreeNode = Me.GetNodeAt(e.X, e.Y)
+                Me.SelectedNode = tempnode
+                Dim TempArgs As New System.Windows.Forms.TreeViewEventArgs(tempnode, System.Windows.Forms.TreeViewAction.ByMouse)
+
+                ' The node is selected first, so handlers can read SelectedNode.
+                RaiseEvent ContextChanged(Me, TempArgs)
+
+            End If
+        Catch ex As Exception
+            ' Exceptions from ContextChanged handlers are shown here and do not propagate.
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+End Class
