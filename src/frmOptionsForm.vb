@@ -34,10 +34,10 @@ Partial Public Class frmOptionsForm
             listAdr2.SelectedIndex = -1 OrElse _
             listAdr3.SelectedIndex = -1 OrElse _
             listAdr4.SelectedIndex = -1 Then
-            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             Return False
         ElseIf txtPortNum.Text = String.Empty Then
-            MsgBox(My.Resources.ErrInvalidPortNumber, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidPortNumber, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             Return False
         End If
 
@@ -106,7 +106,7 @@ Partial Public Class frmOptionsForm
 
     End Sub
 
-    Private Sub txtMaxTable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMaxTable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaxTable.TextChanged
         CType(Me.Owner, Mainform).TrackBar1.Maximum = CInt(txtMaxTable.Text)
     End Sub
 
@@ -185,7 +185,7 @@ Partial Public Class frmOptionsForm
             ' shows the address error and puts focus back on this list.
             listAdr1.SelectedIndex = CInt(listAdr1.Text)
         Catch ex As Exception
-            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             listAdr1.Select()
         End Try
     End Sub
@@ -194,7 +194,7 @@ Partial Public Class frmOptionsForm
         Try
             listAdr3.SelectedIndex = CInt(listAdr3.Text)
         Catch ex As Exception
-            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             listAdr3.Select()
         End Try
     End Sub
@@ -203,7 +203,7 @@ Partial Public Class frmOptionsForm
         Try
             listAdr2.SelectedIndex = CInt(listAdr2.Text)
         Catch ex As Exception
-            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             listAdr2.Select()
         End Try
     End Sub
@@ -212,7 +212,7 @@ Partial Public Class frmOptionsForm
         Try
             listAdr4.SelectedIndex = CInt(listAdr4.Text)
         Catch ex As Exception
-            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OK + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
+            MsgBox(My.Resources.ErrInvalidIAddress, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, System.Windows.Forms.Application.ProductName)
             listAdr4.Select()
         End Try
     End Sub

@@ -108,8 +108,8 @@ Public Class frmPartner
             End Select
             ' Only the bare file name is stored; the folder is not part of the setting.
             My.Settings.PartnerLogo = "partner" & picPartner.Tag
-            Mainform.picPartner.Image = picPartner.Image
-            Mainform.picPartner.Invalidate()
+            fMain.picPartner.Image = picPartner.Image
+            fMain.picPartner.Invalidate()
         Catch ex As Exception
             statusInfo.Text = ex.ToString
         End Try
