@@ -22,13 +22,23 @@ Public Class PartnerTests
     End Sub
 
     <Fact>
-    Public Sub PartnerFieldsShowOnlyAfterThePassword()
-        Dim Guess As New frmPartner
-        Guess.Show()
-        Assert.False(Guess.txtWebAddress.Visible)
-        Guess.txtPassword.Text = "guess"
-        Guess.btnLogin.PerformClick()
-        Assert.True(Guess.IsDisposed)
+    Public Sub PartnerOpensWithAltInOptionsAndShowsFieldsOnlyAfterThePassword()
+        Dim Options As New frmOptionsForm
+        Options.Owner = New Mainform
+        Options.Show()
+        Dim HiddenBeforeLogin, ClosedByWrongPassword As Boolean
+        WhenOpen(Function(f) TypeOf f Is frmPartner, Sub(f)
+                                                         Dim Guess As frmPartner = CType(f, frmPartner)
+                                                         HiddenBeforeLogin = Not Guess.txtWebAddress.Visible
+                                                         Guess.txtPassword.Text = "guess"
+                                                         Guess.btnLogin.PerformClick()
+                                                         ClosedByWrongPassword = Not Guess.Visible
+                                                         If Not ClosedByWrongPassword Then Guess.Close()
+                                                     End Sub)
+        Raise(Options, "OnKeyUp", New KeyEventArgs(Keys.P Or Keys.Alt))
+        Options.Close()
+        Assert.True(HiddenBeforeLogin)
+        Assert.True(ClosedByWrongPassword)
         Dim Partner As frmPartner = LoggedIn()
         Assert.True(Partner.txtWebAddress.Visible)
         Assert.True(Partner.btnSave.Visible)
