@@ -61,6 +61,9 @@ Public Class Mainform
                 MyXMLCreator.XMLLopendeOrders = Words(1)
                 Orders.Clear()
                 Orders.ReadXml(New System.IO.StringReader(Words(1)))
+                ' Mono's DataGrid misses the first line added to an empty table, and a click on it
+                ' then fails; Refresh makes the grid build its rows afresh.
+                CType(BindingContext(Orders, "Orderregel"), CurrencyManager).Refresh()
         End Select
     End Sub
 

@@ -100,6 +100,10 @@ Public Class MainWindowTests
     Public Sub RunningOrdersFillTheGridWithEmptyReadyUnchecked()
         Using Server As New Peer
             Dim Main As Mainform = OpenMain(Server.Port)
+            ' The first line into the empty grid gets a row that can be drawn and clicked.
+            Server.Send("ORDERS|<table><Orderregel><tafelnummer>3</tafelnummer><item>Tea</item><qty>2</qty></Orderregel></table>")
+            Assert.True(Pump(Function() Main.Orders.Orderregel.Count = 1))
+            Assert.Null(Record.Exception(Sub() Main.DataGrid1.GetCellBounds(0, 0)))
             Server.Send("ORDERS|<table><Orderregel><tafelnummer>3</tafelnummer><item>Tea</item><qty>2</qty></Orderregel>" &
                         "<Orderregel><tafelnummer>4</tafelnummer><item>Soup</item><qty>1</qty></Orderregel></table>")
             Assert.True(Pump(Function() Main.Orders.Orderregel.Count = 2))
