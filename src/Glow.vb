@@ -82,8 +82,19 @@ Public Class Glow
             currentTextG = currentTextG + difTextG
             currentTextB = currentTextB + difTextB
 
+            ' Rounded steps can pass the target, so every channel is kept within 0 to 255.
             If currentR < 0 Then currentR = 0
+            If currentG < 0 Then currentG = 0
+            If currentB < 0 Then currentB = 0
             If currentTextR < 0 Then currentTextR = 0
+            If currentTextG < 0 Then currentTextG = 0
+            If currentTextB < 0 Then currentTextB = 0
+            If currentR > 255 Then currentR = 255
+            If currentG > 255 Then currentG = 255
+            If currentB > 255 Then currentB = 255
+            If currentTextR > 255 Then currentTextR = 255
+            If currentTextG > 255 Then currentTextG = 255
+            If currentTextB > 255 Then currentTextB = 255
 
             ctrl.BackColor = System.Drawing.Color.FromArgb(currentR, currentG, currentB)
             ctrl.ForeColor = System.Drawing.Color.FromArgb(currentTextR, currentTextG, currentTextB)

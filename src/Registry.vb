@@ -20,8 +20,8 @@ Public Class Registry
         Try
             Dim data As Byte() = GetValue(rootKey, keyName, valueName)
             If Not (data Is Nothing) Then
-                ' The value bytes are decoded as UTF-16.
-                result = Encoding.Unicode.GetString(data, 0, data.Length)
+                ' The value bytes are decoded as UTF-16, without the terminating null character.
+                result = Encoding.Unicode.GetString(data, 0, data.Length).TrimEnd(ChrW(0))
             End If
         Catch
         End Try

@@ -30,7 +30,7 @@ Handles LinkLabel1.LinkClicked
         ' Display the appropriate link based on the value of the LinkData property of the Link object.
         Dim Target As String = CType(e.Link.LinkData, String)
         ' Determine if the link was a URL.
-        If Not Nothing = Target And Target.StartsWith("www") Then
+        If Not Nothing = Target AndAlso Target.StartsWith("www") Then
             ' Launch the default web browser and set it's target to the URL.
             System.Diagnostics.Process.Start(Target)
         Else

@@ -5,7 +5,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Opens the TCP connection in the constructor and reads on a background thread. Bytes are
-''' collected until the terminator arrives, then LineReceived is raised with the text before it.
+''' collected until the terminator arrives, then LineReceived is raised with the text of each
+''' message before it.
 ''' </summary>
 Public Class UserConnection
 
@@ -207,7 +208,8 @@ Public Class UserConnection
 
     ''' <summary>
     ''' Expects the terminator to be the last bytes buffered and cuts it off before decoding. With a
-    ''' terminator length of 10 and 25 buffered bytes, 15 bytes are decoded.
+    ''' terminator length of 10 and 25 buffered bytes, 15 bytes are decoded. A read that held more
+    ''' than one message leaves terminators inside the text, and each message is raised apart.
     ''' </summary>
     Public Sub ProcessSocketCommand()
 
@@ -230,7 +232,9 @@ Public Class UserConnection
             Dim words() As String = StrReceivedData.Split(New Char() {"|"c})
             ' Runs on the reader thread. If decoding failed above, StrReceivedData is Nothing,
             ' Split throws and no event is raised.
-            RaiseEvent LineReceived(Me, StrReceivedData)
+            For Each Line As String In StrReceivedData.Split(New String() {Network.Terminator}, StringSplitOptions.None)
+                RaiseEvent LineReceived(Me, Line)
+            Next
 
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -23,6 +23,9 @@ Partial Class frmOptionsForm
     End Sub
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox

@@ -28,9 +28,10 @@ Public Class frmPartner
 
         txtPartnerText.Text = My.Settings.PartnerText
         txtWebAddress.Text = My.Settings.PartnerSite
-        If My.Settings.PartnerLogo.ToString <> String.Empty And My.Computer.FileSystem.FileExists(My.Settings.PartnerLogo.ToString) Then
+        ' The logo is kept in the startup folder, whatever the working folder is.
+        If My.Settings.PartnerLogo.ToString <> String.Empty And My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & My.Settings.PartnerLogo.ToString) Then
             Try
-                picPartner.Load(My.Settings.PartnerLogo)
+                picPartner.Load(Application.StartupPath & "\" & My.Settings.PartnerLogo)
                 ' Logos over 120 wide or 90 high are stretched into the box; e.g. 200×80 is
                 ' stretched because of its width. Smaller ones keep their size.
                 If picPartner.Image.Height > 90 Or picPartner.Image.Width > 120 Then
@@ -52,7 +53,7 @@ Public Class frmPartner
     Private Sub btnLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogin.Click
         ' Show all controls except the login controls
         Select Case txtPassword.Text
-            Case "turnover"
+            Case My.Settings.PartnerPassword
                 For Each ctrlX As Control In Me.Controls
                     If ctrlX.Tag <> "neutral" Then
                         ctrlX.Visible = True

@@ -35,6 +35,11 @@ Public Class ConnectionTests
                 Server.Write("</table><data_end>")
                 Assert.True(Pump(Function() Lines.Count > 0))
                 Assert.Equal({"ORDERS|<table></table>"}, Lines)
+                ' Two messages that arrive in one read are raised one by one.
+                Lines.Clear()
+                Server.Write("ORDERS|<table /><data_end>ASSORTIMENT|<Assortiment /><data_end>")
+                Assert.True(Pump(Function() Lines.Count > 1))
+                Assert.Equal({"ORDERS|<table />", "ASSORTIMENT|<Assortiment />"}, Lines)
             Finally
                 Connection.Close()
             End Try

@@ -67,6 +67,7 @@ Public Class PartnerTests
         Using Logo As New Bitmap(30, 20)
             Logo.Save(Chosen, Imaging.ImageFormat.Png)
         End Using
+        Dim Working As String = Environment.CurrentDirectory
         Try
             Dim Partner As frmPartner = LoggedIn()
             ChooseFile(Chosen)
@@ -80,6 +81,13 @@ Public Class PartnerTests
             Assert.Same(Partner.picPartner.Image, main.fMain.picPartner.Image)
             Partner.Close()
 
+            ' The dialog finds the logo in the startup folder when the program runs elsewhere.
+            Environment.CurrentDirectory = IO.Path.GetTempPath
+            Dim Again As frmPartner = LoggedIn()
+            Dim Found As Image = Again.picPartner.Image
+            Again.Close()
+            Assert.NotNull(Found)
+
             Dim Welcome As New Splash
             Welcome.Show()
             Assert.True(General.IsPartner)
@@ -87,6 +95,7 @@ Public Class PartnerTests
             Assert.Contains(Welcome.LinkLabel1.Links.Cast(Of LinkLabel.Link), Function(l) Equals(l.LinkData, "www.bakery.example"))
             Welcome.Close()
         Finally
+            Environment.CurrentDirectory = Working
             IO.File.Delete(Chosen)
             IO.File.Delete(Saved)
             Settings.PartnerLogo = ""

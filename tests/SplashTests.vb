@@ -28,6 +28,8 @@ Public Class SplashTests
         If Started IsNot Nothing Then Assert.Contains("Process.Start", Started.InnerException.StackTrace)
         Web.LinkData = Resources.InfValrolio
         Assert.Null(Record.Exception(Sub() Raise(Welcome.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Web))))
+        Web.LinkData = Nothing
+        Assert.Null(Record.Exception(Sub() Raise(Welcome.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Web))))
         Welcome.Close()
     End Sub
 

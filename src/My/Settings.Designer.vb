@@ -206,6 +206,15 @@ Namespace My
                 Me("CompLogo") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("turnover")>  _
+        Public ReadOnly Property PartnerPassword() As String
+            Get
+                Return CType(Me("PartnerPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
