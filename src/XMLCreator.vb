@@ -1,6 +1,5 @@
 Imports System.Xml.XPath
 Imports System.Xml
-Imports EnhancedTreeView
 Imports System.Windows.Forms
 
 ''' <summary>
