@@ -10,7 +10,6 @@ Public Class Glow
         Dim normalTextR, normalTextG, normalTextB, hoverTextR, hoverTextG, hoverTextB As Int16
         Dim currentR, currentG, currentB, difR, difG, difB As Int16
         Dim currentTextR, currentTextG, currentTextB, difTextR, difTextG, difTextB As Int16
-        Dim stepCount As Int16
 
         ' The "normal" colours are always the start of the fade and the "hover" colours the
         ' target, so Hovering True fades from Control towards ActiveCaption and False fades
@@ -69,11 +68,9 @@ Public Class Glow
         currentTextG = normalTextG
         currentTextB = normalTextB
 
-        stepCount = 0
-
         ' Fifteen rounded steps do not land exactly on the target, so the block after the loop
         ' sets the exact end colours.
-        For x As Int16 = 0 To 14
+        For stepCount As Int16 = 0 To 14
             currentR = currentR + difR
             currentG = currentG + difG
             currentB = currentB + difB
@@ -105,7 +102,6 @@ Public Class Glow
             ' The delay shrinks 30, 28, ... 2 ms, so the fade speeds up, taking 240 ms in all
             ' plus repaint time.
             System.Threading.Thread.Sleep(30 - (stepCount * 2))
-            stepCount = stepCount + 1
         Next
 
         Select Case Hovering

@@ -13,10 +13,9 @@ Public Class MyMenuTreeView
                 ' ContextChanged with no node.
                 Dim tempnode As TreeNode = Me.GetNodeAt(e.X, e.Y)
                 Me.SelectedNode = tempnode
-                Dim TempArgs As New System.Windows.Forms.TreeViewEventArgs(tempnode, System.Windows.Forms.TreeViewAction.ByMouse)
 
                 ' The node is selected first, so handlers can read SelectedNode.
-                RaiseEvent ContextChanged(Me, TempArgs)
+                RaiseEvent ContextChanged(Me, New System.Windows.Forms.TreeViewEventArgs(tempnode, System.Windows.Forms.TreeViewAction.ByMouse))
 
             End If
         Catch ex As Exception

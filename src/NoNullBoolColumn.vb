@@ -9,10 +9,9 @@ Public Class NoNullBoolColumn
     'Methode Overriden deze geeft problemen met databinding in datagrid. als bool=null dan true (vb bug)
 
     Protected Overrides Function GetColumnValueAtRow(ByVal lm As System.Windows.Forms.CurrencyManager, ByVal row As Integer) As Object
-        Dim thevalue As Object = Convert.DBNull
         ' A DBNull cell is returned as False so the checkbox draws unchecked; other values pass
         ' through unchanged.
-        If thevalue.Equals(MyBase.GetColumnValueAtRow(lm, row)) Then
+        If Convert.DBNull.Equals(MyBase.GetColumnValueAtRow(lm, row)) Then
             Return False
         Else
             Return MyBase.GetColumnValueAtRow(lm, row)

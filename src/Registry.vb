@@ -54,7 +54,7 @@ Public Class Registry
                 Dim lpType As Integer = 0
                 ' The first query passes no buffer and only fills dataSize with the byte count
                 ' needed; the second reads into a buffer of that size.
-                Registry.WinApi.RegQueryValueEx(hKey, valueName, 0, lpType, CType(Nothing, Byte()), dataSize)
+                Registry.WinApi.RegQueryValueEx(hKey, valueName, 0, lpType, Nothing, dataSize)
                 ' A zero size, such as a missing or empty value, returns Nothing.
                 If (dataSize <> 0) Then
                     ' Try to read the value.

@@ -229,7 +229,6 @@ Public Class UserConnection
         End Try
 
         Try
-            Dim words() As String = StrReceivedData.Split(New Char() {"|"c})
             ' Runs on the reader thread. If decoding failed above, StrReceivedData is Nothing,
             ' Split throws and no event is raised.
             For Each Line As String In StrReceivedData.Split(New String() {Network.Terminator}, StringSplitOptions.None)
@@ -272,8 +271,6 @@ Public Class UserConnection
                 Next
             End If
             Console.WriteLine("IP addresses found are:")
-            Dim MaxAddressListElement As Integer = 0
-            Dim CurrentAddressListElement As Integer = 0
             ' Returns on the first element; an empty list falls through to Nothing.
             For Each ip In hostEntry.AddressList
                 Return ip

@@ -171,18 +171,18 @@ Public Class XMLCreator
                     Dim TableText As XmlText = xmlDoc.CreateTextNode(CStr(TableNumber))
                     ' Customer, unit price and VAT are always empty, so every Order has the same
                     ' eleven children.
-                    Dim CustomerText As XmlText = xmlDoc.CreateTextNode(CStr(""))
-                    Dim WaiterText As XmlText = xmlDoc.CreateTextNode(CStr(Employee))
-                    Dim CategorieText As XmlText = xmlDoc.CreateTextNode(CStr(parentnode.Parent.Text))
-                    Dim ProductNameText As XmlText = xmlDoc.CreateTextNode(CStr(parentnode.Text))
-                    Dim QuantityText As XmlText = xmlDoc.CreateTextNode(CStr(Node.Text))
+                    Dim CustomerText As XmlText = xmlDoc.CreateTextNode("")
+                    Dim WaiterText As XmlText = xmlDoc.CreateTextNode(Employee)
+                    Dim CategorieText As XmlText = xmlDoc.CreateTextNode(parentnode.Parent.Text)
+                    Dim ProductNameText As XmlText = xmlDoc.CreateTextNode(parentnode.Text)
+                    Dim QuantityText As XmlText = xmlDoc.CreateTextNode(Node.Text)
                     Dim ArtNumberText As XmlText = xmlDoc.CreateTextNode(CStr(parentnode.Tag))
-                    Dim UnitPriceText As XmlText = xmlDoc.CreateTextNode(CStr(""))
+                    Dim UnitPriceText As XmlText = xmlDoc.CreateTextNode("")
                     ' "g" is the general date with short time in the current culture, so this text
                     ' depends on the machine's regional settings.
                     Dim DatumText As XmlText = xmlDoc.CreateTextNode(Format(Now, "g"))
-                    Dim VatpctText As XmlText = xmlDoc.CreateTextNode(CStr(""))
-                    Dim notitieOrderText As XmlText = xmlDoc.CreateTextNode(CStr(parentnode.notitie))
+                    Dim VatpctText As XmlText = xmlDoc.CreateTextNode("")
+                    Dim notitieOrderText As XmlText = xmlDoc.CreateTextNode(parentnode.notitie)
 
                     'making tree
                     RootOrderNode.AppendChild(Table)
