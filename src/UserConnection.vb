@@ -153,7 +153,7 @@ Public Class UserConnection
                 If MainClient.GetStream.CanWrite Then
 
                     'ALL IN
-                    Bytes = System.Text.Encoding.UTF8.GetBytes(Data & "<data_end>")
+                    Bytes = System.Text.Encoding.UTF8.GetBytes(Data & Network.Terminator)
                     ' BeginWrite returns before the bytes are sent; the callback completes the
                     ' write.
                     MainClient.GetStream.BeginWrite(Bytes, 0, Bytes.Length, AddressOf MyStreamWriterCallBack, Nothing)
@@ -180,7 +180,7 @@ Public Class UserConnection
                 If MainClient.GetStream.CanWrite Then
 
                     'ALL IN
-                    Dim Bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(Data & "<data_end>")
+                    Dim Bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(Data & Network.Terminator)
                     MainClient.GetStream.BeginWrite(Bytes, 0, Bytes.Length, AddressOf MyStreamWriterCallBack, Nothing)
 
                 End If
