@@ -11,11 +11,11 @@ Public Class MyMenuTreeView
 
                 ' Clicking off any node gives Nothing, which clears the selection and raises
                 ' ContextChanged with no node.
-                Dim tempnode As TreeNode = Me.GetNodeAt(e.X, e.Y)
-                Me.SelectedNode = tempnode
+                Dim ClickedNode As TreeNode = Me.GetNodeAt(e.X, e.Y)
+                Me.SelectedNode = ClickedNode
 
                 ' The node is selected first, so handlers can read SelectedNode.
-                RaiseEvent ContextChanged(Me, New System.Windows.Forms.TreeViewEventArgs(tempnode, System.Windows.Forms.TreeViewAction.ByMouse))
+                RaiseEvent ContextChanged(Me, New System.Windows.Forms.TreeViewEventArgs(ClickedNode, System.Windows.Forms.TreeViewAction.ByMouse))
 
             End If
         Catch ex As Exception

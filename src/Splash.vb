@@ -1,7 +1,7 @@
 Public Class Splash
     Delegate Sub SetOpacityEventHandler()
     Delegate Sub FormCloseEventHandler()
-    Private MyTimer As Integer
+    Private ElapsedTime As Integer
     Private Sub Splash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Upgrade pulls user settings from the previous version's config. The flag is set
         ' afterwards so the copied value cannot reset it, and a new version's default of False
@@ -39,14 +39,14 @@ Handles LinkLabel1.LinkClicked
     End Sub
     Private Sub ShowOpacity()
         ' For example, opacity 0.7 shows "Opacity 70%".
-        Dim nO As Integer = Math.Round(100 * Me.Opacity)
-        Me.Text = String.Format("Opacity {0}%", nO)
+        Dim OpacityPercent As Integer = Math.Round(100 * Me.Opacity)
+        Me.Text = String.Format("Opacity {0}%", OpacityPercent)
     End Sub
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        MyTimer = MyTimer + Timer1.Interval
+        ElapsedTime = ElapsedTime + Timer1.Interval
         ' Timer1 keeps its default 100 ms interval, so fading starts on the sixth tick (600 ms).
         ' Ten steps of 0.1 then bring opacity to 0 about a second later.
-        If MyTimer > 500 Then
+        If ElapsedTime > 500 Then
             'After 1/2 second change opacity on every tick to show fade
             If Me.Opacity > 0 Then
                 If Me.InvokeRequired Then

@@ -263,11 +263,11 @@ Public Class UserConnection
             Dim ip As IPAddress
             Console.WriteLine("The primary host name is: " + hostEntry.HostName.ToString())
             If hostEntry.Aliases.Length > 0 Then
-                Dim _string As String
+                Dim HostAlias As String
                 Console.WriteLine("Aliases found are:")
 
-                For Each _string In hostEntry.Aliases
-                    Console.WriteLine(_string)
+                For Each HostAlias In hostEntry.Aliases
+                    Console.WriteLine(HostAlias)
                 Next
             End If
             Console.WriteLine("IP addresses found are:")
@@ -276,8 +276,8 @@ Public Class UserConnection
                 Return ip
             Next
 
-        Catch for_ex As Exception
-            Console.WriteLine("GetHostByName failed with error: " + for_ex.Message)
+        Catch ex As Exception
+            Console.WriteLine("GetHostByName failed with error: " + ex.Message)
         End Try
 
         Return Nothing
@@ -288,13 +288,13 @@ Public Class UserConnection
     ''' True if the name resolves. A SocketException raises UserConnError with the message and name
     ''' and returns False; other exceptions are not caught.
     ''' </summary>
-    Public Function CheckByNameOrIP(ByVal vw_name As String) As Boolean
+    Public Function CheckByNameOrIP(ByVal NameOrIP As String) As Boolean
         Try
             'Get the IP adress
-            Dim RelayIP As IPAddress = Dns.Resolve(vw_name).AddressList(0)
-        Catch ex_sockex As SocketException
-            Dim ErrMsg As String = ex_sockex.Message
-            RaiseEvent UserConnError(Me, ErrMsg & " " & vw_name)
+            Dim RelayIP As IPAddress = Dns.Resolve(NameOrIP).AddressList(0)
+        Catch ex As SocketException
+            Dim ErrMsg As String = ex.Message
+            RaiseEvent UserConnError(Me, ErrMsg & " " & NameOrIP)
             Return False
         End Try
 

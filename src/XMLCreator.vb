@@ -139,14 +139,14 @@ Public Class XMLCreator
         'Check if node is a Qty node and not 0
         Try
 
-            Dim MyIntitTree As InheritTreeNode = DirectCast(Node, InheritTreeNode)
+            Dim MyInheritNode As InheritTreeNode = DirectCast(Node, InheritTreeNode)
             ' A node that is not an InheritTreeNode throws here and is skipped; its children are
             ' still walked below.
-            If MyIntitTree.QtyNode Then
+            If MyInheritNode.QtyNode Then
 
                 ' Non-numeric text throws and skips the node; zero or negative quantities are left
                 ' out.
-                If CInt(MyIntitTree.Text) > 0 Then
+                If CInt(MyInheritNode.Text) > 0 Then
                     Ready4Send = True
                     Dim parentnode As InheritTreeNode = DirectCast(Node.Parent, InheritTreeNode) ' we start with the Order.
 
