@@ -1,6 +1,6 @@
 Partial Public Class frmOptionsForm
 
-    Private Overloads Sub OptionsForm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub OptionsForm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         ' Releasing any key while Alt is held opens frmPartner as a modal dialog.
         If e.Alt Then
@@ -9,7 +9,7 @@ Partial Public Class frmOptionsForm
 
     End Sub
 
-    Private Overloads Sub OptionsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OptionsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Dim versie As System.Reflection.AssemblyName = System.Reflection.Assembly.GetExecutingAssembly.GetName
@@ -21,7 +21,7 @@ Partial Public Class frmOptionsForm
 
     End Sub
 
-    Private Overloads Sub OptionsForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub OptionsForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         Me.Dispose()
 

@@ -3,7 +3,7 @@ Public Class frmPartner
     Private Sub txtWebAddress_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtWebAddress.Validating
         ' Address should start with www.
         If Strings.Left(txtWebAddress.Text, 4) <> "www." Or Strings.Left(txtWebAddress.Text, 4) = "WWW." Then
-            MsgBox(My.Resources.Resources.ErrNoValidWWW, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Application.ProductName)
+            MsgBox(My.Resources.ErrNoValidWWW, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Application.ProductName)
             ' Cancelling keeps focus in the field until the address passes.
             e.Cancel = True
         End If
